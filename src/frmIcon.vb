@@ -23,7 +23,9 @@ Public Class frmIcon
         Dim filesHome() As Object
         filesHome = Directory.GetFiles(Application.StartupPath & "\Icon\Home\", "*.png")
         For Each _file As String In filesHome
-            grdIconHome.Rows.Add("", _file.Substring(_file.LastIndexOf("\") + 1))
+            ' GDI+ under Mono takes no "\" in a path, so the separator is the platform's.
+            _file = _file.Replace("\", Path.DirectorySeparatorChar)
+            grdIconHome.Rows.Add("", _file.Substring(_file.LastIndexOf(Path.DirectorySeparatorChar) + 1))
             ' The counter matches the new row's index only because the grid starts empty and has
             ' no new-row placeholder.
             grdIconHome.Rows(int).Cells(0).Value = New Bitmap(_file)
@@ -34,7 +36,8 @@ Public Class frmIcon
         Dim filesMarker() As Object
         filesMarker = Directory.GetFiles(Application.StartupPath & "\Icon\Marker\", "*.png")
         For Each _file As String In filesMarker
-            grdIconMarker.Rows.Add("", _file.Substring(_file.LastIndexOf("\") + 1))
+            _file = _file.Replace("\", Path.DirectorySeparatorChar)
+            grdIconMarker.Rows.Add("", _file.Substring(_file.LastIndexOf(Path.DirectorySeparatorChar) + 1))
             grdIconMarker.Rows(int).Cells(0).Value = New Bitmap(_file)
             int = int + 1
         Next

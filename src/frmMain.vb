@@ -24,6 +24,8 @@ Public Class frmMain
             .Font = New Font(.Font.FontFamily, .Font.Size, .Font.Style Or FontStyle.Bold, GraphicsUnit.Point)
         End With
 
+        ' The folder saved in Setup, if any, is where the files go.
+        If gGetSetting("DestinationFolder") <> String.Empty Then PathFileToSave = gGetSetting("DestinationFolder")
         ' Created at load so the File.CreateText calls on export find the folder.
         If Not Directory.Exists(PathFileToSave) Then
             Directory.CreateDirectory(PathFileToSave)
@@ -42,7 +44,10 @@ Public Class frmMain
 
 
         If openFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            listQso = Adif.GetListQsoFromAdif(openFileDialog.FileName)
+            Dim listRead As List(Of String) = Adif.GetListQsoFromAdif(openFileDialog.FileName)
+            ' A file the parser rejects (it has shown its error box) ends the click like Cancel.
+            If listRead Is Nothing Then Return
+            listQso = listRead
         Else
             ' Cancelling leaves the current log, filters and grid as they were.
             Return
@@ -88,7 +93,7 @@ Public Class frmMain
                 strWork = Riga.Cells(1).Value.ToString & "_"
 
                 'COORDINATE LONGITUDE - LATITUDE
-                If (Riga.Cells(9).Value.ToString <> String.Empty And Riga.Cells(9).Value.ToString <> String.Empty) Then
+                If (Riga.Cells(9).Value.ToString <> String.Empty And Riga.Cells(10).Value.ToString <> String.Empty) Then
                     strGridData = CoordConvAdifToKml(Riga.Cells(9).Value.ToString)
                     strValue = CoordConvAdifToKml(Riga.Cells(10).Value.ToString)
                 Else

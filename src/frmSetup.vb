@@ -82,6 +82,7 @@ Public Class frmSetup
         ' A blank folder box leaves the stored folder as it was.
         If txtDestinationFolder.Text <> String.Empty Then
             Settings.gSetSetting("DestinationFolder", txtDestinationFolder.Text)
+            Globals.PathFileToSave = txtDestinationFolder.Text
         End If
         Settings.gSetSetting("MyLatitude", txtLatitude.Text)
         Settings.gSetSetting("MyLongitude", txtLongitude.Text)
