@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 Public Class RuleTests
 
     Private Shared Function Parse(text As String, ByRef captions As List(Of String)) As List(Of String)
@@ -39,8 +37,8 @@ Public Class RuleTests
                        ({"JN45GE04", "45.185417", "8.504167"}), ({"JN45GE04JK", "45.185156", "8.503299"})}
             Dim lat As String = Nothing, lon As String = Nothing
             Assert.True(LocatorToGridCenter("", c(0), lat, lon))
-            Assert.Equal(CDbl(c(1)), Double.Parse(lat, CultureInfo.InvariantCulture), 5)
-            Assert.Equal(CDbl(c(2)), Double.Parse(lon, CultureInfo.InvariantCulture), 5)
+            Assert.Equal(CDbl(c(1)), Double.Parse(lat, Globalization.CultureInfo.InvariantCulture), 5)
+            Assert.Equal(CDbl(c(2)), Double.Parse(lon, Globalization.CultureInfo.InvariantCulture), 5)
         Next
         For Each bad In {"JN45", "JN45G", "ZZ45GE", "JN45GE0", "JN45GEXX"}
             Dim lat As String = "1", lon As String = "2"
