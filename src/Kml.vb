@@ -108,14 +108,19 @@ Module Kml
 
         coordFull = coord(0).Substring(1, coord(0).Length - 1)
 
-        'negative coordinate calculation
+        'negative coordinate calculation; the sign is prefixed, since negating 0 would drop it
         If coord(0).StartsWith("S") Or coord(0).StartsWith("W") Then
-            coordFull = -CDbl(coordFull)
+            coordFull = "-" & CDbl(coordFull)
         End If
 
         ' Removing the dot gives thousandths of a minute; dividing by 60 gives thousandths of a
         ' degree: 11250/60 = 187.5, CInt rounds to 188, result "045.188".
         coordDx = CInt(coord(1).Replace(".", "") / 60)
+        ' From 59.970 minutes the rounding reaches 1000, which carries into the degree.
+        If coordDx = 1000 Then
+            coordDx = 0
+            coordFull = If(coordFull.StartsWith("-"), "-", "") & (Math.Abs(CDbl(coordFull)) + 1)
+        End If
 
         coordSx = coordFull + "." + coordDx.ToString("000")
         Return coordSx
@@ -169,11 +174,12 @@ Module Kml
             End If
 
             ListQsoOk.Add("<Placemark>")
-            ListQsoOk.Add("<name>" + rec(0) + "</name>")
+            ListQsoOk.Add("<name>" + rec(0).Replace("&", "e") + "</name>")
             ListQsoOk.Add("<description>")
 
             value = rec(3)
-            ' A bare & would make the file invalid XML, so it becomes "e".
+            ' A bare & would make the file invalid XML, so here, in the name and in the lines below
+            ' it becomes "e".
             If rec(3).Contains("&") Then
                 value = rec(3).Replace("&", "e")
             End If
@@ -181,7 +187,7 @@ Module Kml
             ListQsoOk.Add("<br/>")
 
             For loopy = 4 To rec.Count - 1
-                ListQsoOk.Add(rec(loopy) + "<br/>")
+                ListQsoOk.Add(rec(loopy).Replace("&", "e") + "<br/>")
             Next
 
             ListQsoOk.Add("</description>")
@@ -254,7 +260,7 @@ Module Kml
         camera += "<heading>10.200</heading>" + System.Environment.NewLine
         camera += "<tilt>0</tilt>" + System.Environment.NewLine
         camera += "<range>2339536.889500138</range>" + System.Environment.NewLine
-        camera += "<gx:altitudemode>relativeToSeaFloor</gx:altitudemode>" + System.Environment.NewLine
+        camera += "<gx:altitudeMode>relativeToSeaFloor</gx:altitudeMode>" + System.Environment.NewLine
         camera += "</LookAt>" + System.Environment.NewLine
         Return camera
     End Function
@@ -320,7 +326,7 @@ Module Kml
         If Settings.gGetSetting("MyCallsign") <> "" And Settings.gGetSetting("MyLatitude") <> "" And Settings.gGetSetting("MyLongitude") <> "" Then
             formatStation = "<Placemark>" + vbNewLine
             formatStation += "<name>" + Settings.gGetSetting("MyCallsign") + "</name>" + vbNewLine
-            formatStation += "<description>" + Settings.gGetSetting("MyDescription") + "</description>" + vbNewLine
+            formatStation += "<description>" + Settings.gGetSetting("MyDescription").Replace("&", "e") + "</description>" + vbNewLine
             formatStation += "<styleUrl>#MyStyle</styleUrl>" + vbNewLine
             formatStation += "<styleUrl>#MyIconStation</styleUrl>" + vbNewLine
             formatStation += "<Point>" + vbNewLine

@@ -28,9 +28,10 @@ Public Class CreateKmlTests
         gSetSetting("MyCallsign", "IZ1ABC")
         gSetSetting("MyLatitude", "45.07")
         gSetSetting("MyLongitude", "7.68")
-        gSetSetting("MyDescription", "Turin<br/>QTH")
+        gSetSetting("MyDescription", "Turin & Milan<br/>QTH")
         Dim folder As String = Nothing
-        Using main As frmMain = MainFormTests.OpenedMain()
+        Using main As frmMain = MainFormTests.OpenedMain(MainFormTests.SampleLog &
+                "<QSO_DATE:8>20140316 <CALL:5>G0ABC <BAND:3>20M <MODE:3>SSB <LAT:11>N051 30.000 <LON:11>W000 07.500 <EOR>" & vbCrLf)
             Assert.Equal({"INFO"}, CreateKml(main, folder))
         End Using
 
@@ -38,11 +39,11 @@ Public Class CreateKmlTests
         Assert.Matches("^\d{8} \d{6} ALL\.kml$", IO.Path.GetFileName(kmlPath))
         Dim kml As String = File.ReadAllText(kmlPath)
         Dim doc = Xml.Linq.XDocument.Parse(kml)
-        Assert.Equal({"IZ1ABC", "IK2AB", "W1AW"}, doc.Descendants().Where(Function(x) x.Name.LocalName = "Placemark").Select(Function(p) p.Elements().First().Value).ToArray())
+        Assert.Equal({"IZ1ABC", "IK2AB", "W1AW", "G0ABC"}, doc.Descendants().Where(Function(x) x.Name.LocalName = "Placemark").Select(Function(p) p.Elements().First().Value).ToArray())
         Assert.Contains("<href>" & gGetSetting("MarkerIcon") & "</href>", kml)
         Assert.Contains("<href>" & gGetSetting("HomeIcon") & "</href>", kml)
         Assert.Contains("<LookAt>", kml)
-        Assert.Contains("<description>Turin<br/>QTH</description>", kml)
+        Assert.Contains("<description>Turin e Milan<br/>QTH</description>", kml)
         Assert.Contains("<styleUrl>#MyIconStation</styleUrl>", kml)
         Assert.Contains("<coordinates>7.68,45.07</coordinates>", kml)
         Assert.Contains("Dxcc:248 - ITALY", kml)
@@ -50,6 +51,7 @@ Public Class CreateKmlTests
         Assert.Contains("02/01/2014 40M CW<br/>", kml)
         Assert.Contains("<coordinates>8.541667,45.1875</coordinates>", kml)
         Assert.Contains("<coordinates>-72.728,041.714</coordinates>", kml)
+        Assert.Contains("<coordinates>-0.125,051.500</coordinates>", kml)
         Assert.Equal("DL1X_Date:02/01/2014 Band:20M Mode:CW ERROR:Position not Found.",
                      File.ReadAllLines(OnlyFile(folder, "*-ERROR.txt")).First())
     End Sub
