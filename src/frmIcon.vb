@@ -58,6 +58,7 @@ Public Class frmIcon
         ' Typed text is saved as is, with no check that the file exists.
         Settings.gSetSetting("HomeIcon", Application.StartupPath & "\Icon\Home\" & txtHome.Text)
         Settings.gSetSetting("MarkerIcon", Application.StartupPath & "\Icon\Marker\" & txtMarker.Text)
+        DisposeIcons()
         grdIconHome.Rows.Clear()
         grdIconMarker.Rows.Clear()
         Close()
@@ -67,9 +68,17 @@ Public Class frmIcon
         ' The stored settings are left unchanged.
         txtHome.Text = String.Empty
         txtMarker.Text = String.Empty
+        DisposeIcons()
         grdIconHome.Rows.Clear()
         grdIconMarker.Rows.Clear()
         Close()
+    End Sub
+
+    Private Sub DisposeIcons()
+        ' Each bitmap holds its file open until it is disposed; clearing the rows does not do it.
+        For Each row As DataGridViewRow In grdIconHome.Rows.Cast(Of DataGridViewRow)().Concat(grdIconMarker.Rows.Cast(Of DataGridViewRow)())
+            CType(row.Cells(0).Value, Image).Dispose()
+        Next
     End Sub
 
 End Class

@@ -236,7 +236,8 @@ Public Class frmMain
     ''' <summary>
     ''' Splits the date field on "/" as day/month/year, matching the Substring offsets used in
     ''' ComboValueUpdate (0,2 / 3,2 / 6,4). Major and Minor compare strings, so values must be
-    ''' zero-padded to the same width: "09" &lt; "10" holds, "9" &lt; "10" does not.
+    ''' zero-padded to the same width: "09" &lt; "10" holds, "9" &lt; "10" does not. A record with
+    ''' no date has no day, month or year, so it is left out.
     ''' </summary>
     Private Sub CompareDay(period As String, value As String)
 
@@ -248,6 +249,7 @@ Public Class frmMain
             Case "Equals"
                 For Each item As String In filteredQso
                     filters = item.Split(";")
+                    If filters(0) = String.Empty Then Continue For
                     filters = filters(0).Split("/")
                     If (period = "Day" And filters(0) = value) Then listTmp.Add(item)
                     If (period = "Month" And filters(1) = value) Then listTmp.Add(item)
@@ -256,6 +258,7 @@ Public Class frmMain
             Case "Not Equals"
                 For Each item As String In filteredQso
                     filters = item.Split(";")
+                    If filters(0) = String.Empty Then Continue For
                     filters = filters(0).Split("/")
                     If (period = "Day" And filters(0) <> value) Then listTmp.Add(item)
                     If (period = "Month" And filters(1) <> value) Then listTmp.Add(item)
@@ -264,6 +267,7 @@ Public Class frmMain
             Case "Major"
                 For Each item As String In filteredQso
                     filters = item.Split(";")
+                    If filters(0) = String.Empty Then Continue For
                     filters = filters(0).Split("/")
                     If (period = "Day" And filters(0) > value) Then listTmp.Add(item)
                     If (period = "Month" And filters(1) > value) Then listTmp.Add(item)
@@ -272,6 +276,7 @@ Public Class frmMain
             Case "Minor"
                 For Each item As String In filteredQso
                     filters = item.Split(";")
+                    If filters(0) = String.Empty Then Continue For
                     filters = filters(0).Split("/")
                     If (period = "Day" And filters(0) < value) Then listTmp.Add(item)
                     If (period = "Month" And filters(1) < value) Then listTmp.Add(item)
@@ -367,7 +372,7 @@ Public Class frmMain
                 ' already applied; Contains keeps out duplicates.
                 For Each item As String In filteredQso
                     filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(0).Substring(0, 2)) = False And filters(0) <> String.Empty Then cboValue.Items.Add(filters(0).Substring(0, 2))
+                    If filters(0) <> String.Empty AndAlso cboValue.Items.Contains(filters(0).Substring(0, 2)) = False Then cboValue.Items.Add(filters(0).Substring(0, 2))
                 Next
 
             Case "Month"
@@ -375,7 +380,7 @@ Public Class frmMain
                 cboOperators.Items.Add("Minor")
                 For Each item As String In filteredQso
                     filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(0).Substring(3, 2)) = False And filters(0) <> String.Empty Then cboValue.Items.Add(filters(0).Substring(3, 2))
+                    If filters(0) <> String.Empty AndAlso cboValue.Items.Contains(filters(0).Substring(3, 2)) = False Then cboValue.Items.Add(filters(0).Substring(3, 2))
                 Next
 
             Case "Year"
@@ -383,7 +388,7 @@ Public Class frmMain
                 cboOperators.Items.Add("Minor")
                 For Each item As String In filteredQso
                     filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(0).Substring(6, 4)) = False And filters(0) <> String.Empty Then cboValue.Items.Add(filters(0).Substring(6, 4))
+                    If filters(0) <> String.Empty AndAlso cboValue.Items.Contains(filters(0).Substring(6, 4)) = False Then cboValue.Items.Add(filters(0).Substring(6, 4))
                 Next
 
             Case "Date"
@@ -554,7 +559,9 @@ Public Class frmMain
                                                  ByVal Style As DGVHeaderImageAlignments)
         Dim G As Graphics = e.Graphics
         ' The background is filled first so the image and the text paint over it.
-        G.FillRectangle(New SolidBrush(dgv.ColumnHeadersDefaultCellStyle.BackColor), e.CellBounds)
+        Using brush As New SolidBrush(dgv.ColumnHeadersDefaultCellStyle.BackColor)
+            G.FillRectangle(brush, e.CellBounds)
+        End Using
         If img IsNot Nothing Then
             Select Case Style
                 Case DGVHeaderImageAlignments.FillCell

@@ -40,7 +40,8 @@ Public Class frmSetup
             txtLongitude.Text = String.Empty
         End If
         If Settings.gGetSetting("MyDescription") <> String.Empty Then
-            txtDescription.Text = Settings.gGetSetting("MyDescription")
+            ' Stored "<br/>" separators become line breaks again, as FormatTextBoxLines expects.
+            txtDescription.Text = Settings.gGetSetting("MyDescription").Replace("<br/>", vbCrLf)
         Else
             Settings.gSetSetting("MyDescription", String.Empty)
             txtDescription.Text = String.Empty
@@ -118,9 +119,9 @@ Public Class frmSetup
             i += 1
         Loop
         For m As Integer = 0 To locLines.Count - 1
-            ' Each line keeps its trailing CR LF until here. For example, "a" CR LF "b" becomes
-            ' "a<br/>b".
-            locLines(m) = locLines(m).Replace(vbCrLf, "")
+            ' Each line keeps its trailing CR LF (LF alone under Mono) until here. For example, "a"
+            ' CR LF "b" becomes "a<br/>b".
+            locLines(m) = locLines(m).Replace(vbCrLf, "").Replace(vbLf, "")
         Next m
         For k As Integer = 0 To (locLines.Count - 1)
             If k < (locLines.Count - 1) Then

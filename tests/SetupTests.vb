@@ -21,8 +21,7 @@ Public Class SetupTests
             End Using
             Assert.Equal("45.07", gGetSetting("MyLatitude"))
             Assert.Equal("7.68", gGetSetting("MyLongitude"))
-            ' Mono's TextBox ends its lines with LF alone, which the CR LF replace leaves in place.
-            Assert.Equal("Turin<br/>QTH", gGetSetting("MyDescription").Replace(vbLf, ""))
+            Assert.Equal("Turin<br/>QTH", gGetSetting("MyDescription"))
             Assert.Equal(folder, PathFileToSave)
             Assert.Contains("<name>IZ1ABC</name>", GetStation())
             Assert.Contains("<coordinates>7.68,45.07</coordinates>", GetStation())
