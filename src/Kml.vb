@@ -160,8 +160,9 @@ Module Kml
         For Each Fil As KeyValuePair(Of String, String) In FileTxt
             idStation = Fil.Key
             ' Each value holds name, latitude, longitude and description split by '_', then extra
-            ' description lines; fewer than four parts throws.
-            rec = Fil.Value.Split("_"c)
+            ' description lines; fewer than four parts throws. A bare & would make the file invalid
+            ' XML, so in every part it becomes "e".
+            rec = Fil.Value.Replace("&", "e").Split("_"c)
             ' Commas separate longitude and latitude inside coordinates, so decimal commas must
             ' become dots.
             If rec(1).Contains(",") Then
@@ -174,20 +175,15 @@ Module Kml
             End If
 
             ListQsoOk.Add("<Placemark>")
-            ListQsoOk.Add("<name>" + rec(0).Replace("&", "e") + "</name>")
+            ListQsoOk.Add("<name>" + rec(0) + "</name>")
             ListQsoOk.Add("<description>")
 
             value = rec(3)
-            ' A bare & would make the file invalid XML, so here, in the name and in the lines below
-            ' it becomes "e".
-            If rec(3).Contains("&") Then
-                value = rec(3).Replace("&", "e")
-            End If
             ListQsoOk.Add(value)
             ListQsoOk.Add("<br/>")
 
             For loopy = 4 To rec.Count - 1
-                ListQsoOk.Add(rec(loopy).Replace("&", "e") + "<br/>")
+                ListQsoOk.Add(rec(loopy) + "<br/>")
             Next
 
             ListQsoOk.Add("</description>")
