@@ -171,9 +171,9 @@ Public Class Adif
                 End While
 
             Catch ex As Exception
-                Dim st As Object = New StackTrace(ex, True)
-                Dim sf As Object = st.GetFrame(0)
-                Dim line As Object = sf.GetFileLineNumber
+                Dim st As New StackTrace(ex, True)
+                Dim sf As StackFrame = st.GetFrame(0)
+                Dim line As Integer = sf.GetFileLineNumber
 
                 strErrorMessage = "CLASS: Adif" & Environment.NewLine
                 strErrorMessage = strErrorMessage & "FUNCTION: GetListQsoFromAdif" & Environment.NewLine
