@@ -58,9 +58,9 @@ Module Kml
         Dim decimali As String
         Dim pRound As Double
         Dim cardPoint As String
-        Dim pXPar As String = String.Empty
-        Dim pMins As Object
-        Dim pMilsec As Double
+        Dim pDegrees As String = String.Empty
+        Dim pMins As Double
+        Dim pSeconds As Double
         Dim result As String
 
         cardPoint = String.Empty
@@ -80,18 +80,18 @@ Module Kml
 
         ' Truncation keeps the sign, so for S and W both parts are negative until Math.Abs below.
         i = Math.Truncate(nVal) ' Takes truncated value before the decimal (works with positive/ negative values)
-        pMins = Math.Truncate((nVal - Convert.ToSingle(Decimal.Truncate(nVal))) * 60) ' Takes truncated value after the decimal
-        pMilsec = ((nVal - Convert.ToSingle(Decimal.Truncate(nVal))) * 60 - pMins) * 60 ' Some elementary maths
+        pMins = Math.Truncate((nVal - Decimal.Truncate(nVal)) * 60) ' Takes truncated value after the decimal
+        pSeconds = ((nVal - Decimal.Truncate(nVal)) * 60 - pMins) * 60 ' Some elementary maths
 
 
         ' This yields decimal minutes, not seconds: 45.1875 with "lat" gives 11 min 15 s, pRound
         ' 11.25, result "N45 11.25".
-        pRound = Math.Round(((pMins * 60) + pMilsec) / 60, 4) ' Rounds of the value
+        pRound = Math.Round(((pMins * 60) + pSeconds) / 60, 4) ' Rounds of the value
 
-        pXPar = Math.Abs(i).ToString
+        pDegrees = Math.Abs(i).ToString
         decimali = Math.Abs(pRound).ToString(System.Globalization.CultureInfo.CreateSpecificCulture("en-US"))
 
-        result = cardPoint & pXPar & " " & decimali
+        result = cardPoint & pDegrees & " " & decimali
         Return result
     End Function
 
@@ -100,7 +100,6 @@ Module Kml
         Dim coordSx As String 'final variable that stores the coordinate converted for kml format 
         Dim coordDx As Integer
         Dim coord As String()
-        coord = Nothing
         ' Expects a cardinal letter, degrees, one space and minutes with exactly three decimals,
         ' such as "N045 11.250"; without the space coord(1) throws.
         coord = cAdif.Split
@@ -132,20 +131,13 @@ Module Kml
     ''' <param name="FileTxt"></param>
     ''' <remarks></remarks>
     Public Sub WriteFileKml(ByRef FileTxt As Dictionary(Of String, String))
-        Dim idStation As String = String.Empty
-        Dim currentRecord As String
-        Dim value As String = String.Empty
         Dim rec As String() = Nothing
         Dim ListQsoOk As New ArrayList
         Dim i% = 0
-        Dim loopy% = 0
 
         'sw object
         Dim sw As System.IO.StreamWriter = Nothing
         Dim line As String = String.Empty
-
-        currentRecord = String.Empty
-        value = String.Empty
 
         'add necessary section to form the kml file
         ListQsoOk.Add(Kml.GetHeaderKml)
@@ -158,7 +150,6 @@ Module Kml
 
         'create file
         For Each Fil As KeyValuePair(Of String, String) In FileTxt
-            idStation = Fil.Key
             ' Each value holds name, latitude, longitude and description split by '_', then extra
             ' description lines; fewer than four parts throws. A bare & would make the file invalid
             ' XML, so in every part it becomes "e".
@@ -166,24 +157,21 @@ Module Kml
             ' Commas separate longitude and latitude inside coordinates, so decimal commas must
             ' become dots.
             If rec(1).Contains(",") Then
-                value = rec(1).Replace(",", ".")
-                rec(1) = value
+                rec(1) = rec(1).Replace(",", ".")
             End If
             If rec(2).Contains(",") Then
-                value = rec(2).Replace(",", ".")
-                rec(2) = value
+                rec(2) = rec(2).Replace(",", ".")
             End If
 
             ListQsoOk.Add("<Placemark>")
             ListQsoOk.Add("<name>" + rec(0) + "</name>")
             ListQsoOk.Add("<description>")
 
-            value = rec(3)
-            ListQsoOk.Add(value)
+            ListQsoOk.Add(rec(3))
             ListQsoOk.Add("<br/>")
 
-            For loopy = 4 To rec.Count - 1
-                ListQsoOk.Add(rec(loopy) + "<br/>")
+            For i = 4 To rec.Count - 1
+                ListQsoOk.Add(rec(i) + "<br/>")
             Next
 
             ListQsoOk.Add("</description>")
