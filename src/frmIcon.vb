@@ -19,8 +19,8 @@ Public Class frmIcon
             Settings.gSetSetting("MarkerIcon", Application.StartupPath & "\Icon\Marker\" & txtMarker.Text)
         End If
 
-        Dim int As Integer = 0
-        Dim filesHome() As Object
+        Dim rowIndex As Integer = 0
+        Dim filesHome() As String
         filesHome = Directory.GetFiles(Application.StartupPath & "\Icon\Home\", "*.png")
         For Each _file As String In filesHome
             ' GDI+ under Mono takes no "\" in a path, so the separator is the platform's.
@@ -28,18 +28,18 @@ Public Class frmIcon
             grdIconHome.Rows.Add("", _file.Substring(_file.LastIndexOf(Path.DirectorySeparatorChar) + 1))
             ' The counter matches the new row's index only because the grid starts empty and has
             ' no new-row placeholder.
-            grdIconHome.Rows(int).Cells(0).Value = New Bitmap(_file)
-            int = int + 1
+            grdIconHome.Rows(rowIndex).Cells(0).Value = New Bitmap(_file)
+            rowIndex = rowIndex + 1
         Next
 
-        int = 0
-        Dim filesMarker() As Object
+        rowIndex = 0
+        Dim filesMarker() As String
         filesMarker = Directory.GetFiles(Application.StartupPath & "\Icon\Marker\", "*.png")
         For Each _file As String In filesMarker
             _file = _file.Replace("\", Path.DirectorySeparatorChar)
             grdIconMarker.Rows.Add("", _file.Substring(_file.LastIndexOf(Path.DirectorySeparatorChar) + 1))
-            grdIconMarker.Rows(int).Cells(0).Value = New Bitmap(_file)
-            int = int + 1
+            grdIconMarker.Rows(rowIndex).Cells(0).Value = New Bitmap(_file)
+            rowIndex = rowIndex + 1
         Next
     End Sub
 

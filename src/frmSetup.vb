@@ -66,19 +66,16 @@ Public Class frmSetup
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        Dim c As String = String.Empty
         Settings.gSetSetting("MyCallsign", txtCallsign.Text)
         Settings.gSetSetting("MyLocator", txtLocator.Text)
         ' Coordinates are stored with a dot as the decimal separator, so commas typed under a
         ' comma-decimal locale are converted. The box is updated too, so it shows what gets
         ' stored.
         If txtLatitude.Text.Contains(",") Then
-            c = txtLatitude.Text.Replace(",", ".")
-            txtLatitude.Text = c
+            txtLatitude.Text = txtLatitude.Text.Replace(",", ".")
         End If
         If txtLongitude.Text.Contains(",") Then
-            c = txtLongitude.Text.Replace(",", ".")
-            txtLongitude.Text = c
+            txtLongitude.Text = txtLongitude.Text.Replace(",", ".")
         End If
         ' A blank folder box leaves the stored folder as it was.
         If txtDestinationFolder.Text <> String.Empty Then
