@@ -76,8 +76,8 @@ Public Class frmMain
         Dim listError As New List(Of String)
 
         Dim strWork As String = String.Empty
-        Dim strGridData As String = String.Empty
-        Dim strValue As String = String.Empty
+        Dim strLatitude As String = String.Empty
+        Dim strLongitude As String = String.Empty
 
         Dim foundError As Boolean = False
 
@@ -94,24 +94,23 @@ Public Class frmMain
 
                 'COORDINATE LONGITUDE - LATITUDE
                 If (Riga.Cells(9).Value.ToString <> String.Empty And Riga.Cells(10).Value.ToString <> String.Empty) Then
-                    strGridData = CoordConvAdifToKml(Riga.Cells(9).Value.ToString)
-                    strValue = CoordConvAdifToKml(Riga.Cells(10).Value.ToString)
+                    strLatitude = CoordConvAdifToKml(Riga.Cells(9).Value.ToString)
+                    strLongitude = CoordConvAdifToKml(Riga.Cells(10).Value.ToString)
                 Else
-                    strGridData = "000.0"
-                    strValue = "000.0"
+                    strLatitude = "000.0"
+                    strLongitude = "000.0"
                 End If
 
                 ' "000.0" marks a missing coordinate. If either one is missing, the position is
                 ' taken from the locator instead.
-                If (strGridData = "000.0" Or strValue = "000.0") Then  'NO COORDINATE FOUND, USE LOCATOR
+                If (strLatitude = "000.0" Or strLongitude = "000.0") Then  'NO COORDINATE FOUND, USE LOCATOR
 
                     If (Riga.Cells(2).Value.ToString <> String.Empty) Then
 
-                        ' strGridData and strValue are appended right after this call as latitude
-                        ' and longitude.
-                        LocatorToGridCenter(Riga.Cells(1).Value.ToString, Riga.Cells(2).Value.ToString, strGridData, strValue)
-                        strWork += strGridData + "_"
-                        strWork += strValue + "_"
+                        ' The centre of the locator's square fills strLatitude and strLongitude.
+                        LocatorToGridCenter(Riga.Cells(1).Value.ToString, Riga.Cells(2).Value.ToString, strLatitude, strLongitude)
+                        strWork += strLatitude + "_"
+                        strWork += strLongitude + "_"
 
                     Else  'NO LOCATOR - WRITE ERROR FILE
                         strWork = strWork & "Date:" & Riga.Cells(0).Value.ToString & " Band:" & Riga.Cells(3).Value.ToString & " Mode:" & Riga.Cells(4).Value.ToString
@@ -121,7 +120,7 @@ Public Class frmMain
                         foundError = True
                     End If
                 Else
-                    ' Same conversion as strGridData and strValue above.
+                    ' Same conversion as strLatitude and strLongitude above.
                     strWork += CoordConvAdifToKml(Riga.Cells(9).Value.ToString) + "_"
                     strWork += CoordConvAdifToKml(Riga.Cells(10).Value.ToString) + "_"
                 End If
@@ -188,15 +187,13 @@ Public Class frmMain
         frmSetup.ShowDialog()
     End Sub
 
-    Private Sub btnFilter_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFilter.Click
+    Private Sub btnFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFilter.Click
         filterQso()
         UpdateCombo(filteredQso)
         FillGrid(filteredQso)
     End Sub
 
     Private Sub filterQso()
-
-        Dim filters() As String = Nothing
 
         Dim fieldSelected As Object = cboFields.SelectedItem
 
@@ -242,45 +239,45 @@ Public Class frmMain
     Private Sub CompareDay(period As String, value As String)
 
         Dim listTmp As New List(Of String)
-        Dim filters() As String = Nothing
+        Dim fields() As String = Nothing
 
         Select Case cboOperators.SelectedItem
 
             Case "Equals"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If filters(0) = String.Empty Then Continue For
-                    filters = filters(0).Split("/")
-                    If (period = "Day" And filters(0) = value) Then listTmp.Add(item)
-                    If (period = "Month" And filters(1) = value) Then listTmp.Add(item)
-                    If (period = "Year" And filters(2) = value) Then listTmp.Add(item)
+                    fields = item.Split(";")
+                    If fields(0) = String.Empty Then Continue For
+                    fields = fields(0).Split("/")
+                    If (period = "Day" And fields(0) = value) Then listTmp.Add(item)
+                    If (period = "Month" And fields(1) = value) Then listTmp.Add(item)
+                    If (period = "Year" And fields(2) = value) Then listTmp.Add(item)
                 Next
             Case "Not Equals"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If filters(0) = String.Empty Then Continue For
-                    filters = filters(0).Split("/")
-                    If (period = "Day" And filters(0) <> value) Then listTmp.Add(item)
-                    If (period = "Month" And filters(1) <> value) Then listTmp.Add(item)
-                    If (period = "Year" And filters(2) <> value) Then listTmp.Add(item)
+                    fields = item.Split(";")
+                    If fields(0) = String.Empty Then Continue For
+                    fields = fields(0).Split("/")
+                    If (period = "Day" And fields(0) <> value) Then listTmp.Add(item)
+                    If (period = "Month" And fields(1) <> value) Then listTmp.Add(item)
+                    If (period = "Year" And fields(2) <> value) Then listTmp.Add(item)
                 Next
             Case "Major"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If filters(0) = String.Empty Then Continue For
-                    filters = filters(0).Split("/")
-                    If (period = "Day" And filters(0) > value) Then listTmp.Add(item)
-                    If (period = "Month" And filters(1) > value) Then listTmp.Add(item)
-                    If (period = "Year" And filters(2) > value) Then listTmp.Add(item)
+                    fields = item.Split(";")
+                    If fields(0) = String.Empty Then Continue For
+                    fields = fields(0).Split("/")
+                    If (period = "Day" And fields(0) > value) Then listTmp.Add(item)
+                    If (period = "Month" And fields(1) > value) Then listTmp.Add(item)
+                    If (period = "Year" And fields(2) > value) Then listTmp.Add(item)
                 Next
             Case "Minor"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If filters(0) = String.Empty Then Continue For
-                    filters = filters(0).Split("/")
-                    If (period = "Day" And filters(0) < value) Then listTmp.Add(item)
-                    If (period = "Month" And filters(1) < value) Then listTmp.Add(item)
-                    If (period = "Year" And filters(2) < value) Then listTmp.Add(item)
+                    fields = item.Split(";")
+                    If fields(0) = String.Empty Then Continue For
+                    fields = fields(0).Split("/")
+                    If (period = "Day" And fields(0) < value) Then listTmp.Add(item)
+                    If (period = "Month" And fields(1) < value) Then listTmp.Add(item)
+                    If (period = "Year" And fields(2) < value) Then listTmp.Add(item)
                 Next
         End Select
 
@@ -347,7 +344,7 @@ Public Class frmMain
 
     Private Sub ComboValueUpdate(ByVal comboFieldsValue As String)
 
-        Dim filters() As String = Nothing
+        Dim fields() As String = Nothing
 
         cboValue.Items.Clear()
         cboOperators.Items.Clear()
@@ -371,78 +368,78 @@ Public Class frmMain
                 ' Value lists come from filteredQso, so they offer only values left by the filters
                 ' already applied; Contains keeps out duplicates.
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If filters(0) <> String.Empty AndAlso cboValue.Items.Contains(filters(0).Substring(0, 2)) = False Then cboValue.Items.Add(filters(0).Substring(0, 2))
+                    fields = item.Split(";")
+                    If fields(0) <> String.Empty AndAlso cboValue.Items.Contains(fields(0).Substring(0, 2)) = False Then cboValue.Items.Add(fields(0).Substring(0, 2))
                 Next
 
             Case "Month"
                 cboOperators.Items.Add("Major")
                 cboOperators.Items.Add("Minor")
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If filters(0) <> String.Empty AndAlso cboValue.Items.Contains(filters(0).Substring(3, 2)) = False Then cboValue.Items.Add(filters(0).Substring(3, 2))
+                    fields = item.Split(";")
+                    If fields(0) <> String.Empty AndAlso cboValue.Items.Contains(fields(0).Substring(3, 2)) = False Then cboValue.Items.Add(fields(0).Substring(3, 2))
                 Next
 
             Case "Year"
                 cboOperators.Items.Add("Major")
                 cboOperators.Items.Add("Minor")
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If filters(0) <> String.Empty AndAlso cboValue.Items.Contains(filters(0).Substring(6, 4)) = False Then cboValue.Items.Add(filters(0).Substring(6, 4))
+                    fields = item.Split(";")
+                    If fields(0) <> String.Empty AndAlso cboValue.Items.Contains(fields(0).Substring(6, 4)) = False Then cboValue.Items.Add(fields(0).Substring(6, 4))
                 Next
 
             Case "Date"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(0)) = False And filters(0) <> String.Empty Then cboValue.Items.Add(filters(0))
+                    fields = item.Split(";")
+                    If cboValue.Items.Contains(fields(0)) = False And fields(0) <> String.Empty Then cboValue.Items.Add(fields(0))
                 Next
 
             Case "Callsign"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(1)) = False And filters(1) <> String.Empty Then cboValue.Items.Add(filters(1))
+                    fields = item.Split(";")
+                    If cboValue.Items.Contains(fields(1)) = False And fields(1) <> String.Empty Then cboValue.Items.Add(fields(1))
                 Next
 
             Case "Locator"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(2)) = False And filters(2) <> String.Empty Then cboValue.Items.Add(filters(2))
+                    fields = item.Split(";")
+                    If cboValue.Items.Contains(fields(2)) = False And fields(2) <> String.Empty Then cboValue.Items.Add(fields(2))
                 Next
 
             Case "Band"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(3)) = False And filters(3) <> String.Empty Then cboValue.Items.Add(filters(3))
+                    fields = item.Split(";")
+                    If cboValue.Items.Contains(fields(3)) = False And fields(3) <> String.Empty Then cboValue.Items.Add(fields(3))
                 Next
 
             Case "Mode"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(4)) = False And filters(4) <> String.Empty Then cboValue.Items.Add(filters(4))
+                    fields = item.Split(";")
+                    If cboValue.Items.Contains(fields(4)) = False And fields(4) <> String.Empty Then cboValue.Items.Add(fields(4))
                 Next
 
             Case "Country"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(5)) = False And filters(5) <> String.Empty Then cboValue.Items.Add(filters(5))
+                    fields = item.Split(";")
+                    If cboValue.Items.Contains(fields(5)) = False And fields(5) <> String.Empty Then cboValue.Items.Add(fields(5))
                 Next
 
             Case "Dxcc"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(6)) = False And filters(6) <> String.Empty Then cboValue.Items.Add(filters(6))
+                    fields = item.Split(";")
+                    If cboValue.Items.Contains(fields(6)) = False And fields(6) <> String.Empty Then cboValue.Items.Add(fields(6))
                 Next
 
             Case "State"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(7)) = False And filters(7) <> String.Empty Then cboValue.Items.Add(filters(7))
+                    fields = item.Split(";")
+                    If cboValue.Items.Contains(fields(7)) = False And fields(7) <> String.Empty Then cboValue.Items.Add(fields(7))
                 Next
 
             Case "County"
                 For Each item As String In filteredQso
-                    filters = item.Split(";")
-                    If cboValue.Items.Contains(filters(8)) = False And filters(8) <> String.Empty Then cboValue.Items.Add(filters(8))
+                    fields = item.Split(";")
+                    If cboValue.Items.Contains(fields(8)) = False And fields(8) <> String.Empty Then cboValue.Items.Add(fields(8))
                 Next
 
             ' Any field name without a case here closes the form.
